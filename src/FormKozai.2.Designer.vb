@@ -1,0 +1,52 @@
+Partial Class FormKozai
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txtFukasa As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents btnKozai As System.Windows.Forms.Button
+    Friend WithEvents BtnAra As System.Windows.Forms.Button
+    Friend WithEvents BtnSiage As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents txtSpeedR As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtSpeed As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents RdobtnNo As System.Windows.Forms.RadioButton
+    Friend WithEvents RdobtnYes As System.Windows.Forms.RadioButton
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents txtKaisu As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Rdobtn2way As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdobtn1way As System.Windows.Forms.RadioButton
+    Friend WithEvents txtFeed3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtFile As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtFile2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFile4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents txtFile3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents BtnAraCheck As System.Windows.Forms.Button
+    Friend WithEvents BtnSiageCheck As System.Windows.Forms.Button
+    Friend WithEvents btnEditF As System.Windows.Forms.Button
+    Friend WithEvents btnEditR As System.Windows.Forms.Button
+    Friend WithEvents btnEditRC As System.Windows.Forms.Button
+    Friend WithEvents btnEditFC As System.Windows.Forms.Button
+    Friend WithEvents BtnTimeS As System.Windows.Forms.Button
+    Friend WithEvents BtnTimeA As System.Windows.Forms.Button
+End Class
