@@ -417,6 +417,7 @@ Partial Public Class FormKozai
         ' tool with a margin of 5 gives 15.
         Box3 = Kozai.AddLen(CutR2 + RapidXplus)                                 '工具半径と周囲の安全領域を足した幅で作る
         CutterR = CutterD / 2.0
+        Box4 = Kozai.AddLen(CutterR + RapidXplus)                               '仕上げ工具半径と周囲の安全領域を足した幅で作る
         Analysis = True
     End Function
 
