@@ -1,0 +1,80 @@
+''' <summary>
+''' FormMain: Language.ini and Parameter.ini at start, Parameter.ini at close, the language
+''' button, START behind the licence check, and the program's own start.
+''' </summary>
+Public Class StartTests
+    Implements IDisposable
+
+    Private ReadOnly Dir As String = Application.StartupPath
+    Private ReadOnly Shipped As String = File.ReadAllText(Path.Combine(Dir, "Parameter.ini"))
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.WriteAllText(Path.Combine(Dir, "Parameter.ini"), Shipped)
+        File.Delete(Path.Combine(Dir, "Language.ini"))
+    End Sub
+
+    Private Sub Settings(language As String, parameters As String)
+        File.WriteAllText(Path.Combine(Dir, "Language.ini"), language)
+        File.WriteAllText(Path.Combine(Dir, "Parameter.ini"), parameters)
+    End Sub
+
+    <Fact>
+    Public Sub LoadReadsLanguageAndParametersAndClosingWritesThemBack()
+        Settings("ENGLISH" & vbCrLf & "OFF" & vbCrLf, "ed" & vbCrLf & "1200" & vbCrLf & "1300" & vbCrLf & "1400" & vbCrLf & "1.5" & vbCrLf & "2.5" & vbCrLf)
+        Ui.Run(Sub()
+                   Dim f As New FormMain
+                   f.Show()
+                   Assert.Equal("START", f.btnKozai.Text)
+                   Assert.Equal("Steel Block cutting by Diagonal line", f.Text)
+                   Assert.False(f.btnEnglish.Visible)
+                   Assert.Equal(1300, FastY)
+                   Assert.Equal(2.5, G01Hosei)
+                   FastZ = 900
+                   f.Close()
+               End Sub)
+        Assert.Equal({"ed", "1200", "1300", "900", "1.5", "2.5"}, File.ReadAllLines(Path.Combine(Dir, "Parameter.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub LanguageButtonSwitchesTheCaptions()
+        Settings("JAPANESE" & vbCrLf & "ON" & vbCrLf, Shipped)
+        Ui.Run(Sub()
+                   Dim f As New FormMain
+                   f.Show()
+                   Assert.True(f.btnEnglish.Visible)
+                   Assert.Equal("実行", f.btnKozai.Text)
+                   f.btnEnglish.PerformClick()
+                   Assert.Equal("START", f.btnKozai.Text)
+                   Assert.Equal("Japanese", f.btnEnglish.Text)
+                   f.btnEnglish.PerformClick()
+                   Assert.Equal("実行", f.btnKozai.Text)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartIsRefusedByTheLicenceStandIn()
+        Dim opened As Boolean = False
+        Ui.Run(Sub()
+                   English = False
+                   Dim f As New FormMain
+                   f.Show()
+                   Dim texts = Ui.Answering(Sub() f.btnKozai.PerformClick(), Sub(d) opened = True)
+                   Assert.Equal({"正常な Kozai_UserMath.dllファイルがありません。"}, texts)
+                   f.Close()
+               End Sub)
+        Assert.False(opened)
+    End Sub
+
+    <Fact>
+    Public Sub ProgramStartsThroughMyApplication()
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "Kozai.exe") & """") With {.UseShellExecute = False}
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p As Process = Process.Start(info)
+            Dim exited As Boolean = p.WaitForExit(5000)
+            If Not exited Then p.Kill()
+            Assert.False(exited)
+        End Using
+    End Sub
+
+End Class
