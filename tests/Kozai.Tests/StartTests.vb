@@ -67,14 +67,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub ProgramStartsThroughMyApplication()
+    Public Sub ProgramStartsWithFormMain()
         Dim info As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "Kozai.exe") & """") With {.UseShellExecute = False}
         info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim windows As String = ""
         Using p As Process = Process.Start(info)
-            Dim exited As Boolean = p.WaitForExit(5000)
-            If Not exited Then p.Kill()
-            Assert.False(exited)
+            For i As Integer = 1 To 40
+                Threading.Thread.Sleep(250)
+                Dim x As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                windows = Process.Start(x).StandardOutput.ReadToEnd()
+                If windows.Contains("鋼材合わせ面　ＮＣデータ作成") Then Exit For
+            Next
+            p.Kill()
         End Using
+        Assert.Contains("鋼材合わせ面　ＮＣデータ作成", windows)
     End Sub
 
 End Class
