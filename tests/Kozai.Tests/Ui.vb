@@ -4,7 +4,11 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 Public Module Ui
 
-    ''' <summary>Runs body on a new STA thread, as the program runs its forms, and rethrows its failure.</summary>
+    ''' <summary>
+    ''' Runs body on a new STA thread, as the program runs its forms, and rethrows its failure. A body
+    ''' still running after two minutes (a message box that every repaint brings back) fails, and its
+    ''' thread is left behind.
+    ''' </summary>
     Public Sub Run(body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Threading.Thread(Sub()
@@ -15,8 +19,9 @@ Public Module Ui
                                           End Try
                                       End Sub)
         t.SetApartmentState(Threading.ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(120000) Then Throw New TimeoutException("The forms did not finish.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -26,20 +31,23 @@ Public Module Ui
     ''' </summary>
     Public Function Answering(action As Action, Optional inspect As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
+        Dim answered As New List(Of Form)
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms
-                                    If f.Modal AndAlso f.Visible Then
-                                        tm.Stop()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                    If f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f) Then
+                                        answered.Add(f)
                                         Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                         If field IsNot Nothing Then
                                             texts.Add(CStr(field.GetValue(f)))
                                             f.DialogResult = DialogResult.OK
                                         Else
-                                            If inspect IsNot Nothing Then inspect(f)
+                                            ' A timer does not tick again inside its own tick: a
+                                            ' message box that inspect brings up is answered by
+                                            ' another.
+                                            If inspect IsNot Nothing Then texts.AddRange(Answering(Sub() inspect(f)))
                                             f.Close()
                                         End If
-                                        tm.Start()
                                         Exit For
                                     End If
                                 Next
