@@ -11,30 +11,25 @@ Public Class UserFormMente
         CheckRegS1(Ra1, Sa1)
         CheckRegS2(Ra2, Sa2)
 
-        ' The same reading as UserCheckRight: no key at all is none, a key without the mark is
-        ' moved out.
+        ' The same reading as UserCheckRight: no key at all is none (0), a key without the mark is
+        ' moved out (1), otherwise registered (2).
+        Dim State As Integer = 2
+        If Not Ra1 And Not Ra2 Then
+            State = 0
+        ElseIf Ra1 And Not Sa1 Or Ra2 And Not Sa2 Then
+            State = 1
+        End If
+
         If English = True Then
             Me.Text = "Maintenance"
             Label1.Text = "License"
             btnClose.Text = "Close"
-            If Not Ra1 And Not Ra2 Then
-                lblState.Text = "None"
-            ElseIf Ra1 And Not Sa1 Or Ra2 And Not Sa2 Then
-                lblState.Text = "Moved out of this computer"
-            Else
-                lblState.Text = "Registered"
-            End If
+            lblState.Text = {"None", "Moved out of this computer", "Registered"}(State)
         Else
             Me.Text = "メンテナンス"
             Label1.Text = "ライセンス"
             btnClose.Text = "閉じる"
-            If Not Ra1 And Not Ra2 Then
-                lblState.Text = "なし"
-            ElseIf Ra1 And Not Sa1 Or Ra2 And Not Sa2 Then
-                lblState.Text = "このパソコンから外されました"
-            Else
-                lblState.Text = "登録済み"
-            End If
+            lblState.Text = {"なし", "このパソコンから外されました", "登録済み"}(State)
         End If
 
     End Sub
