@@ -51,9 +51,14 @@ Module DispModule
     ''' Pixel of the model point (x, y, z) in the current view, scale and origin.
     ''' </summary>
     Friend Function Pix(ByVal x As Double, ByVal y As Double, ByVal z As Double) As PointF
-        Dim vx As Double = Rot(1, 1) * x + Rot(1, 2) * y + Rot(1, 3) * z
-        Dim vy As Double = Rot(2, 1) * x + Rot(2, 2) * y + Rot(2, 3) * z
-        Return New PointF(CSng(xp + vx * Scal), CSng(yp - vy * Scal))
+        Return New PointF(CSng(xp + View(1, x, y, z) * Scal), CSng(yp - View(2, x, y, z) * Scal))
+    End Function
+
+    ''' <summary>
+    ''' The model point (x, y, z) along the view's axis k.
+    ''' </summary>
+    Private Function View(ByVal k As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double) As Double
+        Return Rot(k, 1) * x + Rot(k, 2) * y + Rot(k, 3) * z
     End Function
 
     Private Function Pix(ByVal a() As Double) As PointF
@@ -73,7 +78,7 @@ Module DispModule
         Next
         For Each p As Double() In ar.Pts
             For k = 1 To 2
-                Dim v As Double = Rot(k, 1) * p(1) + Rot(k, 2) * p(2) + Rot(k, 3) * p(3)
+                Dim v As Double = View(k, p(1), p(2), p(3))
                 Vmin(k) = Math.Min(Vmin(k), v) : Vmax(k) = Math.Max(Vmax(k), v)
             Next
             For k = 1 To 3

@@ -22,6 +22,13 @@ Module NcModule
     Friend Class NcMove
         Public G As Integer
         Public X1, Y1, Z1, X2, Y2, Z2, CX, CY, F As Double
+
+        ''' <summary>
+        ''' An arc's radius: from its centre to its start.
+        ''' </summary>
+        Public Function R() As Double
+            Return Math.Sqrt((X1 - CX) ^ 2 + (Y1 - CY) ^ 2)
+        End Function
     End Class
 
     ''' <summary>
@@ -109,7 +116,7 @@ Module NcModule
             Area1.Pnt(m.X2, m.Y2, m.Z2)
             If m.G >= 2 Then
                 ' The square round the arc's circle keeps the whole arc in the window.
-                Dim r As Double = Math.Sqrt((m.X1 - m.CX) ^ 2 + (m.Y1 - m.CY) ^ 2)
+                Dim r As Double = m.R()
                 Area1.Pnt(m.CX - r, m.CY - r, m.Z2) : Area1.Pnt(m.CX + r, m.CY - r, m.Z2)
                 Area1.Pnt(m.CX - r, m.CY + r, m.Z2) : Area1.Pnt(m.CX + r, m.CY + r, m.Z2)
                 sw.WriteLine("-9988")
@@ -152,8 +159,7 @@ Module NcModule
                 If m.G = 1 Then
                     len = Math.Sqrt(dx * dx + dy * dy + dz * dz)
                 Else
-                    Dim r As Double = Math.Sqrt((m.X1 - m.CX) ^ 2 + (m.Y1 - m.CY) ^ 2)
-                    Dim arc As Double = r * ArcSweep(m.X1, m.Y1, m.X2, m.Y2, m.CX, m.CY, m.G)
+                    Dim arc As Double = m.R() * ArcSweep(m.X1, m.Y1, m.X2, m.Y2, m.CX, m.CY, m.G)
                     len = Math.Sqrt(arc * arc + dz * dz)
                 End If
                 t1 += len / m.F * G01Hosei
