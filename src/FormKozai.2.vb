@@ -277,7 +277,8 @@ Partial Public Class FormKozai
 					sw.Close()
 					Exit Sub
 				End If
-				ZKiri = -Zkirikomi
+				' A step down past the depth cuts the first pass at the depth.
+				ZKiri = Math.Max(-Zkirikomi, -LenZ)
 				' Ofuku = 1 retracts to RapidZ after every depth and returns to SP, so each cut
 				' runs SP to EP. The other branch zigzags between SP and EP without retracting.
 				If Ofuku = 1 Then

@@ -49,85 +49,85 @@ Partial Public Class FormKozai
             ' fields, Kijun, TateYoko, MigiHidari, 7 more text fields, G92, Ofuku). Adding,
             ' removing or reordering a line shifts every value after it.
             If System.IO.File.Exists(Curdr & "\Kozai.ini") Then
-                Dim inifile As New StreamReader(Curdr & "\Kozai.ini")
+                Using inifile As New StreamReader(Curdr & "\Kozai.ini")
 
-                txtZrapid.Text = inifile.ReadLine
-                txtNige.Text = inifile.ReadLine
-                txtDia.Text = inifile.ReadLine
-                txtFeed.Text = inifile.ReadLine
-                txtSpeed.Text = inifile.ReadLine
-                txtKaisu.Text = inifile.ReadLine
-                txtFeed3.Text = inifile.ReadLine
-                txtDia2.Text = inifile.ReadLine
-                txtNokosi.Text = inifile.ReadLine
-                txtFeedR.Text = inifile.ReadLine
-                txtSpeedR.Text = inifile.ReadLine
-                txtMiniHaba.Text = inifile.ReadLine
-                txtMaxHaba.Text = inifile.ReadLine
-                txtZkirikomi.Text = inifile.ReadLine
-                txtFukasa.Text = inifile.ReadLine
-                txtLenX.Text = inifile.ReadLine
-                txtLenY.Text = inifile.ReadLine
-                txtLenZ.Text = inifile.ReadLine
-                ' ReadLine returns Nothing past the end of a short file, and CInt turns that into
-                ' 0, so a truncated file falls through to the Else branches below. A non-numeric
-                ' line makes CInt throw, which jumps to the Catch with later fields unread.
-                Kijun = CInt(inifile.ReadLine)
-                TateYoko = CInt(inifile.ReadLine)
-                MigiHidari = CInt(inifile.ReadLine)
+                    txtZrapid.Text = inifile.ReadLine
+                    txtNige.Text = inifile.ReadLine
+                    txtDia.Text = inifile.ReadLine
+                    txtFeed.Text = inifile.ReadLine
+                    txtSpeed.Text = inifile.ReadLine
+                    txtKaisu.Text = inifile.ReadLine
+                    txtFeed3.Text = inifile.ReadLine
+                    txtDia2.Text = inifile.ReadLine
+                    txtNokosi.Text = inifile.ReadLine
+                    txtFeedR.Text = inifile.ReadLine
+                    txtSpeedR.Text = inifile.ReadLine
+                    txtMiniHaba.Text = inifile.ReadLine
+                    txtMaxHaba.Text = inifile.ReadLine
+                    txtZkirikomi.Text = inifile.ReadLine
+                    txtFukasa.Text = inifile.ReadLine
+                    txtLenX.Text = inifile.ReadLine
+                    txtLenY.Text = inifile.ReadLine
+                    txtLenZ.Text = inifile.ReadLine
+                    ' ReadLine returns Nothing past the end of a short file, and CInt turns that into
+                    ' 0, so a truncated file falls through to the Else branches below. A non-numeric
+                    ' line makes CInt throw, which jumps to the Catch with later fields unread.
+                    Kijun = CInt(inifile.ReadLine)
+                    TateYoko = CInt(inifile.ReadLine)
+                    MigiHidari = CInt(inifile.ReadLine)
 
-                ' Only 1, 2 and 3 select their own start corner. Any other value, including 0 from
-                ' a missing line, selects RadioButton4.
-                If Kijun = 1 Then
-                    RadioButton1.Checked = True
-                ElseIf Kijun = 2 Then
-                    RadioButton2.Checked = True
-                ElseIf Kijun = 3 Then
-                    RadioButton3.Checked = True
-                Else
-                    RadioButton4.Checked = True
-                End If
+                    ' Only 1, 2 and 3 select their own start corner. Any other value, including 0 from
+                    ' a missing line, selects RadioButton4.
+                    If Kijun = 1 Then
+                        RadioButton1.Checked = True
+                    ElseIf Kijun = 2 Then
+                        RadioButton2.Checked = True
+                    ElseIf Kijun = 3 Then
+                        RadioButton3.Checked = True
+                    Else
+                        RadioButton4.Checked = True
+                    End If
 
 
-                ' Only 1 selects RadioButton5. Every other value selects RadioButton6.
-                If TateYoko = 1 Then
-                    RadioButton5.Checked = True
-                Else
-                    RadioButton6.Checked = True
-                End If
+                    ' Only 1 selects RadioButton5. Every other value selects RadioButton6.
+                    If TateYoko = 1 Then
+                        RadioButton5.Checked = True
+                    Else
+                        RadioButton6.Checked = True
+                    End If
 
-                ' Only 1 selects RadioButton7. Every other value selects RadioButton8.
-                If MigiHidari = 1 Then
-                    RadioButton7.Checked = True
-                Else
-                    RadioButton8.Checked = True
-                End If
+                    ' Only 1 selects RadioButton7. Every other value selects RadioButton8.
+                    If MigiHidari = 1 Then
+                        RadioButton7.Checked = True
+                    Else
+                        RadioButton8.Checked = True
+                    End If
 
-                txtNagasa.Text = inifile.ReadLine
-                txtAngle.Text = inifile.ReadLine
-                txtDir.Text = inifile.ReadLine
-                txtFile.Text = inifile.ReadLine
-                txtFile2.Text = inifile.ReadLine
-                txtFile3.Text = inifile.ReadLine
-                txtFile4.Text = inifile.ReadLine
-                G92 = CInt(inifile.ReadLine)
-                Ofuku = CInt(inifile.ReadLine)
+                    txtNagasa.Text = inifile.ReadLine
+                    txtAngle.Text = inifile.ReadLine
+                    txtDir.Text = inifile.ReadLine
+                    txtFile.Text = inifile.ReadLine
+                    txtFile2.Text = inifile.ReadLine
+                    txtFile3.Text = inifile.ReadLine
+                    txtFile4.Text = inifile.ReadLine
+                    G92 = CInt(inifile.ReadLine)
+                    Ofuku = CInt(inifile.ReadLine)
 
-                ' Only 1 selects Yes. Every other value selects No.
-                If G92 = 1 Then
-                    RdobtnYes.Checked = True
-                Else
-                    RdobtnNo.Checked = True
-                End If
+                    ' Only 1 selects Yes. Every other value selects No.
+                    If G92 = 1 Then
+                        RdobtnYes.Checked = True
+                    Else
+                        RdobtnNo.Checked = True
+                    End If
 
-                ' Only 1 selects 1WAY. Every other value selects 2WAY.
-                If Ofuku = 1 Then
-                    Rdobtn1way.Checked = True
-                Else
-                    Rdobtn2way.Checked = True
-                End If
+                    ' Only 1 selects 1WAY. Every other value selects 2WAY.
+                    If Ofuku = 1 Then
+                        Rdobtn1way.Checked = True
+                    Else
+                        Rdobtn2way.Checked = True
+                    End If
 
-                inifile.Close()
+                End Using
             End If
             ' The English labels are applied inside the Try after the ini read. A read error skips
             ' them and leaves the designer captions. A missing ini file does not skip them.

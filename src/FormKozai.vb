@@ -31,8 +31,7 @@ Partial Public Class FormKozai
 
     Private Function Analysis() As Boolean
 
-        ' Only empty text is caught here; text that is not a number still reaches CDbl or CInt
-        ' below, which throw instead of showing a message.
+        ' Empty text is caught first, then text that is not a number, before CDbl or CInt below.
         If txtZrapid.Text = "" Or txtDia2.Text = "" Or txtFeedR.Text = "" Or txtSpeedR.Text = "" Or txtZkirikomi.Text = "" Or _
             txtMiniHaba.Text = "" Or txtMaxHaba.Text = "" Or txtNokosi.Text = "" Or _
             txtDia.Text = "" Or txtFeed.Text = "" Or txtSpeed.Text = "" Or txtKaisu.Text = "" Or txtFukasa.Text = "" Or _
@@ -46,6 +45,21 @@ Partial Public Class FormKozai
                 MsgBox("Fill out the Blank.", MsgBoxStyle.OkOnly, "Error!")
             Else
                 MsgBox("空白の項目があります。空白を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
+            End If
+            Analysis = False
+            Exit Function
+
+        End If
+        If Not IsNumeric(txtZrapid.Text) Or Not IsNumeric(txtDia2.Text) Or Not IsNumeric(txtFeedR.Text) Or Not IsNumeric(txtSpeedR.Text) Or _
+            Not IsNumeric(txtZkirikomi.Text) Or Not IsNumeric(txtMiniHaba.Text) Or Not IsNumeric(txtMaxHaba.Text) Or Not IsNumeric(txtNokosi.Text) Or _
+            Not IsNumeric(txtDia.Text) Or Not IsNumeric(txtFeed.Text) Or Not IsNumeric(txtSpeed.Text) Or Not IsNumeric(txtKaisu.Text) Or _
+            Not IsNumeric(txtFukasa.Text) Or Not IsNumeric(txtLenX.Text) Or Not IsNumeric(txtLenY.Text) Or Not IsNumeric(txtLenZ.Text) Or _
+            Not IsNumeric(txtNagasa.Text) Or Not IsNumeric(txtAngle.Text) Or Not IsNumeric(txtNige.Text) Or Not IsNumeric(txtFeed3.Text) Then
+
+            If English = True Then
+                MsgBox("There is a Value that is not a Number. Input a Number.", MsgBoxStyle.OkOnly, "Error!")
+            Else
+                MsgBox("数値でない項目があります。数値を入力してください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Analysis = False
             Exit Function

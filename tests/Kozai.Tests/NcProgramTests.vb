@@ -53,6 +53,23 @@ Public Class NcProgramTests
     End Sub
 
     <Fact>
+    Public Sub TwoWayRoughingWithAStepDownPastTheDepthCutsAtTheDepth()
+        Dim dir As String = Ui.NewDir()
+        Ui.Run(Sub()
+                   English = False
+                   Dim f As FormKozai = Ui.WorkedCase(dir)
+                   f.Rdobtn2way.Checked = True
+                   f.txtZkirikomi.Text = "40"
+                   Assert.Equal({"完了！"}, Start(f))
+                   f.Close()
+               End Sub)
+        ' Each of the 6 passes goes down to the depth 30 once, there and back.
+        Dim rough As String() = File.ReadAllLines(Path.Combine(dir, "R.NC"))
+        Assert.Equal(12, Array.FindAll(rough, Function(l) l = "G01Z-30.000").Length)
+        Assert.DoesNotContain("G01Z-40.000", rough)
+    End Sub
+
+    <Fact>
     Public Sub RefusedFieldsWriteNothing()
         Dim dir As String = Ui.NewDir()
         Ui.Run(Sub()
@@ -60,6 +77,8 @@ Public Class NcProgramTests
                    Dim f As FormKozai = Ui.WorkedCase(dir)
                    f.txtFeed.Text = ""
                    Assert.Equal({"空白の項目があります。空白を埋めてください。"}, Start(f))
+                   f.txtFeed.Text = "2OO"
+                   Assert.Equal({"数値でない項目があります。数値を入力してください。"}, Start(f))
                    f.txtFeed.Text = "200"
                    f.txtMiniHaba.Text = "15"
                    Assert.Equal({"０＜標準切削幅＜最大切削幅　で入力してください。"}, Start(f))
