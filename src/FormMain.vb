@@ -54,6 +54,7 @@ Public Class FormMain
             End If
 
             Me.Close()
+            Exit Sub
         End If
 
         Try
@@ -102,20 +103,19 @@ Public Class FormMain
             End If
 
             If File.Exists(Curdr & "\Parameter.ini") = True Then
-                Dim stm2 As StreamReader
-                stm2 = New StreamReader(Curdr & "\Parameter.ini")
+                Using stm2 As StreamReader = New StreamReader(Curdr & "\Parameter.ini")
 
-                UseEditor = stm2.ReadLine()
+                    UseEditor = stm2.ReadLine()
 
-                ' A line that is not a number throws. Every later value then stays unread, and
-                ' Hyoji is skipped.
-                FastX = CInt(stm2.ReadLine())
-                FastY = CInt(stm2.ReadLine())
-                FastZ = CInt(stm2.ReadLine())
-                G00Hosei = CDbl(stm2.ReadLine())
-                G01Hosei = CDbl(stm2.ReadLine())
+                    ' A line that is not a number throws. Every later value then stays unread, and
+                    ' Hyoji is skipped; the file is closed all the same.
+                    FastX = CInt(stm2.ReadLine())
+                    FastY = CInt(stm2.ReadLine())
+                    FastZ = CInt(stm2.ReadLine())
+                    G00Hosei = CDbl(stm2.ReadLine())
+                    G01Hosei = CDbl(stm2.ReadLine())
 
-                stm2.Close()
+                End Using
 
             End If
 

@@ -33,6 +33,17 @@ Public Class StartTests
                    f.Close()
                End Sub)
         Assert.Equal({"ed", "1200", "1300", "900", "1.5", "2.5"}, File.ReadAllLines(Path.Combine(Dir, "Parameter.ini")))
+
+        ' A word where a number belongs is reported, and closing still writes the file.
+        Settings("ENGLISH" & vbCrLf, "ed2" & vbCrLf & "fast" & vbCrLf)
+        Dim texts As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   Dim f As New FormMain
+                   texts = Ui.Answering(Sub() f.Show())
+                   f.Close()
+               End Sub)
+        Assert.Single(texts)
+        Assert.Equal("ed2", File.ReadAllLines(Path.Combine(Dir, "Parameter.ini"))(0))
     End Sub
 
     <Fact>
