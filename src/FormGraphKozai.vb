@@ -23,6 +23,7 @@ Public Class FormGraphKozai
     Private Pwidth As Integer
     Private Pheight As Integer
     Private isDrag As Boolean = False
+    Private isPlotError As Boolean = False
     Private theRectangle As Rectangle = New Rectangle(New Point(0, 0), New Size(0, 0))
     Private startPoint As Point
     Private endPoint As Point
@@ -66,7 +67,8 @@ Public Class FormGraphKozai
     End Sub
     ''' <summary>
     ''' reset = 1 recomputes the extents and fits the scale. reset = 0 keeps the current scale and
-    ''' origin, so a zoom survives redraws and repaints. Any exception is shown in a message box.
+    ''' origin, so a zoom survives redraws and repaints. An exception is shown in a message box
+    ''' once, until a drawing succeeds: dismissing the box repaints, and that fails the same way.
     ''' </summary>
     Private Sub KozaiPlot(ByVal reset As Integer)
         Dim crcl = New Circle(0, 0, 10) '' 鋼材カーライン
@@ -107,8 +109,12 @@ Public Class FormGraphKozai
                 zahyokei(nxtPen)
             End If
             If incp > 0 Then ncplot20()
+            isPlotError = False
         Catch ex As Exception
-            MsgBox(ex.Message)
+            If Not isPlotError Then
+                isPlotError = True
+                MsgBox(ex.Message)
+            End If
         End Try
     End Sub
     Private Sub plotKozai()
@@ -207,39 +213,43 @@ Public Class FormGraphKozai
         myPenD.color = Color.Yellow
         myPenD.width = 1
         Dim aa2 As String
-        Do
-            Dim istr2 As Integer
-            aa2 = Ssr.ReadLine
-            If aa2 Is Nothing Then Exit Do
-            istr2 = CInt(aa2)
-            If istr2 = -9999 Then Exit Do
-            aa2 = Ssr.ReadLine
-            ' Fields must be separated by single spaces, since an empty field fails CDbl. More
-            ' than 10 fields overruns arr.
-            Dim ss As String() = aa2.Split(" ")
-            Dim i As Integer = 0
-            ' arr is reused, so entries past this record's field count keep values from earlier
-            ' records.
-            For Each sss As String In ss
-                i += 1
-                arr(i) = CDbl(sss)
-            Next
-            If istr2 = 1011 Or istr2 = 1012 Then
-                movf2(3, arr, 4, xy, 1)
-                If istr2 = 1011 Then
-                    GoLine(arr, xy)
-                Else
-                    GoLineD(arr, xy)
+        Try
+            Do
+                Dim istr2 As Integer
+                aa2 = Ssr.ReadLine
+                If aa2 Is Nothing Then Exit Do
+                istr2 = CInt(aa2)
+                If istr2 = -9999 Then Exit Do
+                aa2 = Ssr.ReadLine
+                If aa2 Is Nothing Then Exit Do
+                ' Fields must be separated by single spaces, since an empty field fails CDbl. More
+                ' than 10 fields overruns arr.
+                Dim ss As String() = aa2.Split(" ")
+                Dim i As Integer = 0
+                ' arr is reused, so entries past this record's field count keep values from earlier
+                ' records.
+                For Each sss As String In ss
+                    i += 1
+                    arr(i) = CDbl(sss)
+                Next
+                If istr2 = 1011 Or istr2 = 1012 Then
+                    movf2(3, arr, 4, xy, 1)
+                    If istr2 = 1011 Then
+                        GoLine(arr, xy)
+                    Else
+                        GoLineD(arr, xy)
+                    End If
+                ElseIf istr2 = 1013 Then
+                    pltArr(arr)
+                ElseIf istr2 = 1014 Then
+                    dspCir(arr)         '' 円描画
+                ElseIf istr2 = -9988 Then
+                    dspArc(arr)         '' 円弧描画
                 End If
-            ElseIf istr2 = 1013 Then
-                pltArr(arr)
-            ElseIf istr2 = 1014 Then
-                dspCir(arr)         '' 円描画
-            ElseIf istr2 = -9988 Then
-                dspArc(arr)         '' 円弧描画
-            End If
-        Loop Until aa2 Is Nothing
-        Ssr.Close()
+            Loop Until aa2 Is Nothing
+        Finally
+            Ssr.Close()
+        End Try
     End Sub
     Private Sub ToolXY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolXY.Click
         type = 1
@@ -385,6 +395,7 @@ Public Class FormGraphKozai
         ' Screen coordinates are kept because DrawReversibleFrame works in screen space. The start
         ' point is recorded for any button, but only the left button starts a drag.
         startPoint = pic.PointToScreen(New Point(e.X, e.Y))
+        endPoint = New Point(0, 0)
     End Sub
     Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureBox1.MouseMove
         If isDrag = True Then
@@ -416,8 +427,8 @@ Public Class FormGraphKozai
             Next
             theRectangle = New Rectangle(0, 0, 0, 0)
 
-            ' A zero point means no drag since the last zoom. Both points are set back to zero
-            ' after zooming.
+            ' A zero end point means no drag since the press, which sets it to zero. Both points
+            ' are set back to zero after zooming.
             If startPoint.X = 0 And startPoint.Y = 0 Then Exit Sub
             If endPoint.X = 0 And endPoint.Y = 0 Then Exit Sub
             ' Drags under 10 pixels in either direction count as a click and leave the view
@@ -433,8 +444,8 @@ Public Class FormGraphKozai
             Dim xm As Integer = Pwidth / 2
             Dim ym As Integer = Pheight / 2
             ' Pwithの比率　ー＞　ymで求める
-            Dim xp As Double = CDbl((Pos2.X - Pos1.X) / Pwidth)
-            Dim yp As Double = CDbl((Pos2.Y - Pos1.Y) / Pheight)
+            Dim xp As Double = CDbl(Math.Abs(Pos2.X - Pos1.X) / Pwidth)
+            Dim yp As Double = CDbl(Math.Abs(Pos2.Y - Pos1.Y) / Pheight)
             Dim cl As Double
             ' The larger fraction is used so the whole rectangle fits. Example: a 250×140 drag on
             ' a 1000×700 picture gives 0.25 and 0.2, so the scale grows by 4.

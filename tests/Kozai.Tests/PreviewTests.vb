@@ -71,6 +71,56 @@ Public Class PreviewTests
         Assert.False(opened)
     End Sub
 
+    ''' <summary>A left-button press at a, a move to b unless it is a, and the release at b.</summary>
+    Private Shared Sub Drag(pb As PictureBox, a As Point, b As Point)
+        Dim mouse = Function(name As String, p As Point) GetType(Control).GetMethod("OnMouse" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pb, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+        mouse("Down", a)
+        If b <> a Then mouse("Move", b)
+        mouse("Up", b)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingUpAndLeftZoomsToTheRectangleAndAClickDoesNot()
+        Dim zoom, afterClick, fits As Double
+        Ui.Run(Sub()
+                   Dim f As FormKozai = Ui.WorkedCase(Ui.NewDir())
+                   Ui.Answering(Sub() f.btnKozai.PerformClick(),
+                                Sub(d)
+                                    Dim pb As PictureBox = DirectCast(d, FormGraphKozai).PictureBox1
+                                    Dim s As Double = Scal
+                                    ' 250 x 140 on the picture: the wider fraction rules.
+                                    fits = 1 / Math.Max(250 / pb.Width, 140 / pb.Height)
+                                    Drag(pb, New Point(300, 200), New Point(50, 60))
+                                    zoom = Scal / s
+                                    ' A drag too narrow to zoom, then a click far from it.
+                                    Drag(pb, New Point(100, 100), New Point(105, 200))
+                                    Drag(pb, New Point(400, 300), New Point(400, 300))
+                                    afterClick = Scal / s
+                                End Sub)
+                   f.Close()
+               End Sub)
+        Assert.Equal(fits, zoom, 6)
+        Assert.Equal(zoom, afterClick, 9)
+    End Sub
+
+    <Fact>
+    Public Sub APreviewThatCannotBeDrawnSaysSoOnce()
+        Dim dir As String = Ui.NewDir()
+        File.WriteAllLines(Path.Combine(dir, "F.NC"), {"G00X10.Y5.", "G01X20."})
+        Dim texts As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   Dim f As FormKozai = Ui.WorkedCase(dir)
+                   texts = Ui.Answering(Sub() f.BtnSiage.PerformClick(),
+                                        Sub(d)
+                                            File.Delete(Path.Combine(Curdr, "File10"))
+                                            DirectCast(d, FormGraphKozai).PictureBox1.Refresh()
+                                            DirectCast(d, FormGraphKozai).PictureBox1.Refresh()
+                                        End Sub)
+                   f.Close()
+               End Sub)
+        Assert.Single(texts)
+    End Sub
+
     <Fact>
     Public Sub SetscaleFitsTheAreaAndAPointLandsOnItsPixel()
         Dim ar As New Area
