@@ -423,10 +423,10 @@ Partial Public Class FormKozai
 	End Sub
 
 	'-----------------------------------------------------------------------
-	'   Procedure   : Private FormRadius_FormClosing
+	'   Procedure   : Private FormKozai_FormClosing
 	'   Description : Close Event ( This form )
 	'-----------------------------------------------------------------------
-	Private Sub FormRadius_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub FormKozai_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 		'-----------------------------------------------------------------------      
 		' write to condition file

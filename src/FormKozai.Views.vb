@@ -39,7 +39,7 @@ Partial Public Class FormKozai
 
 #Region "Setup       タイトル"
 
-    Private Sub FormRadius_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormKozai_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' StartupPath puts Kozai.ini beside the executable, whatever the working directory is.
         Curdr = Application.StartupPath()
