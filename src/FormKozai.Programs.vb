@@ -75,7 +75,7 @@ Partial Public Class FormKozai
 			'-----------------------------------------------------------------------      
 			' final process
 			'-----------------------------------------------------------------------      
-			Dim Tmp1, Tmp2 As Double
+			Dim Dist, Pitch As Double
 			Dim Line2 As New Line
 			Dim tmpLine As Line
 			Dim P1, P2 As New Pnt
@@ -216,31 +216,31 @@ Partial Public Class FormKozai
 					P1.Y = 0
 				End If
 			End If
-			' Tmp1 comes back as the length that, less NokosiRyo, is split into roughing passes
+			' Dist comes back as the length that, less NokosiRyo, is split into roughing passes
 			' below.
-			Line1.Perpen(P1, P2, Tmp1)
+			Line1.Perpen(P1, P2, Dist)
 			tmpLine = New Line(Line1.SP, P1)
 			' Only the sign of this Line / Line result is used. A positive value picks ParaSide 1
 			' for the offsets below; zero or negative picks 2.
-			tmpY = CType(Line1, Line) / tmpLine
+			tmpY = Line1 / tmpLine
 			If tmpY > 0 Then
 				ParaSide = 1
 			Else
 				ParaSide = 2
 			End If
 			sw = New StreamWriter(FilePath2)
-			Tmp1 = Tmp1 - NokosiRyo
-			' Fix truncates toward zero. For example, Tmp1 = 23 and Xkirikomi = 5 give Xkiri = 4
-			' and Tmp2 = 5.75. If XMaxkiri is 5, this adds one pass, giving Xkiri = 5 and Tmp2 =
+			Dist = Dist - NokosiRyo
+			' Fix truncates toward zero. For example, Dist = 23 and Xkirikomi = 5 give Xkiri = 4
+			' and Pitch = 5.75. If XMaxkiri is 5, this adds one pass, giving Xkiri = 5 and Pitch =
 			' 4.6. At most one pass is added here.
-			Dim Xkiri As Integer = Fix(Tmp1 / Xkirikomi)
+			Dim Xkiri As Integer = Fix(Dist / Xkirikomi)
 			' Forcing at least one pass keeps the division below from being by zero, even when
-			' Tmp1 is smaller than Xkirikomi.
+			' Dist is smaller than Xkirikomi.
 			If Xkiri = 0 Then Xkiri = 1
-			Tmp2 = Tmp1 / Xkiri
-			If Tmp2 > XMaxkiri Then
+			Pitch = Dist / Xkiri
+			If Pitch > XMaxkiri Then
 				Xkiri = Xkiri + 1
-				Tmp2 = Tmp1 / Xkiri
+				Pitch = Dist / Xkiri
 			End If
 			sw.WriteLine("%")
 			sw.WriteLine("(DIAGONAL CUT ROUGHING)")
@@ -256,14 +256,14 @@ Partial Public Class FormKozai
 			sw.WriteLine("S" & Format(SpeedR, "0"))
 			sw.WriteLine("F" & Format(FeedR, "0"))
 			sw.WriteLine("M03")
-			Dim l, ZKiri As Double
-			' Passes run from the farthest offset inward. With Tmp2 = 4.6, NokosiRyo = 0.5 and
-			' CutR2 = 5, l goes from 24.4 at i = 4 down to 5.5 at i = 0. The last pass leaves
+			Dim Offset, ZKiri As Double
+			' Passes run from the farthest offset inward. With Pitch = 4.6, NokosiRyo = 0.5 and
+			' CutR2 = 5, Offset goes from 24.4 at i = 4 down to 5.5 at i = 0. The last pass leaves
 			' NokosiRyo in place for the finish program.
 			For i As Integer = Xkiri - 1 To 0 Step -1
 				sw.WriteLine("(---------- NEW LINE ----------)")
-				l = Tmp2 * i + NokosiRyo + CutR2
-				Line2 = Line1.Para(ParaSide, l)
+				Offset = Pitch * i + NokosiRyo + CutR2
+				Line2 = Line1.Para(ParaSide, Offset)
 				Box3.Intsec(Line2, InterSecFlg, tmpLine)
 
 				' On this exit the roughing file is closed part-written. The finish and check
@@ -304,14 +304,14 @@ Partial Public Class FormKozai
 					sw.WriteLine("G00Z" & Format(ZKiri + 10, "0.000"))
 					sw.WriteLine("G01Z" & Format(ZKiri, "0.000"))
 					sw.WriteLine("G01X" & Format(tmpLine.EP.X, "0.000") & "Y" & Format(tmpLine.EP.Y, "0.000"))
-					' Tmp5 = 1 means the tool is at EP. It flips at each new depth, and a negative
-					' value sends the tool back toward SP.
-					Dim Tmp5 As Integer = 1
+					' Direction = 1 means the tool is at EP. It flips at each new depth, and a
+					' negative value sends the tool back toward SP.
+					Dim Direction As Integer = 1
 					ZKiri = ZKiri - Zkirikomi
 					While ZKiri > -LenZ
 						sw.WriteLine("G01Z" & Format(ZKiri, "0.000"))
-						Tmp5 = Tmp5 * (-1)
-						If Tmp5 < 0 Then
+						Direction = Direction * (-1)
+						If Direction < 0 Then
 							sw.WriteLine("G01X" & Format(tmpLine.SP.X, "0.000") & "Y" & Format(tmpLine.SP.Y, "0.000"))
 						Else
 							sw.WriteLine("G01X" & Format(tmpLine.EP.X, "0.000") & "Y" & Format(tmpLine.EP.Y, "0.000"))
@@ -319,8 +319,8 @@ Partial Public Class FormKozai
 						ZKiri = ZKiri - Zkirikomi
 					End While
 					sw.WriteLine("G01Z" & Format(-LenZ, "0.000"))
-					Tmp5 = Tmp5 * (-1)
-					If Tmp5 < 0 Then
+					Direction = Direction * (-1)
+					If Direction < 0 Then
 						sw.WriteLine("G01X" & Format(tmpLine.SP.X, "0.000") & "Y" & Format(tmpLine.SP.Y, "0.000"))
 					Else
 						sw.WriteLine("G01X" & Format(tmpLine.EP.X, "0.000") & "Y" & Format(tmpLine.EP.Y, "0.000"))
@@ -351,11 +351,11 @@ Partial Public Class FormKozai
 			sw.WriteLine("S" & Format(SpeedR, "0"))
 			sw.WriteLine("F" & Format(FeedR, "0"))
 			sw.WriteLine("M03")
-			Dim TmpKai As Integer = 0
+			Dim Probed As Integer = 0
 			For i As Integer = Xkiri - 1 To 0 Step -1
 				sw.WriteLine("(---------- NEW LINE ----------)")
-				l = Tmp2 * i + NokosiRyo + CutR2
-				Line2 = Line1.Para(ParaSide, l)
+				Offset = Pitch * i + NokosiRyo + CutR2
+				Line2 = Line1.Para(ParaSide, Offset)
 				Box3.Intsec(Line2, InterSecFlg, tmpLine)
 
 				If InterSecFlg = 0 Then
@@ -370,14 +370,14 @@ Partial Public Class FormKozai
 				sw.WriteLine("G00X" & Format(tmpLine.SP.X, "0.000") & "Y" & Format(tmpLine.SP.Y, "0.000"))
 				sw.WriteLine("G00Z10.000")
 				sw.WriteLine("G01Z0.000")
-				' TmpKai limits the full-depth probe and optional stop to the first, outermost
+				' Probed limits the full-depth probe and optional stop to the first, outermost
 				' line. Every other line is traced at Z0 only.
-				If TmpKai = 0 Then
+				If Probed = 0 Then
 					sw.WriteLine("G01Z" & Format(-LenZ, "0.000"))
 					sw.WriteLine("M01")
 					sw.WriteLine("M03")
 					sw.WriteLine("G00Z0.000")
-					TmpKai = 1
+					Probed = 1
 				End If
 				sw.WriteLine("G01X" & Format(tmpLine.EP.X, "0.000") & "Y" & Format(tmpLine.EP.Y, "0.000"))
 				sw.WriteLine("G00Z" & Format(RapidZ, "0.000"))

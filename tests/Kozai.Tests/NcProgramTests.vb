@@ -31,7 +31,7 @@ Public Class NcProgramTests
         ' Roughing: the corner (100, 0) lies 80 cos 30 from Line1; less the remainder 0.5 that is
         ' 6 passes (standard width 10) of 68.782 / 6 each, the last one 0.5 + 10 (tool radius) off.
         Dim rough As String() = File.ReadAllLines(Path.Combine(dir, "R.NC"))
-        Dim tmp2 As Double = (80 * Math.Cos(Math.PI / 6) - 0.5) / 6
+        Dim pitch As Double = (80 * Math.Cos(Math.PI / 6) - 0.5) / 6
         Dim passes As New List(Of Double)
         For i As Integer = 0 To rough.Length - 1
             If rough(i).StartsWith("(---------- NEW LINE") Then
@@ -43,7 +43,7 @@ Public Class NcProgramTests
         Next
         Assert.Equal(6, passes.Count)
         For i As Integer = 0 To 5
-            Assert.Equal(tmp2 * (5 - i) + 10.5, passes(i), 2)
+            Assert.Equal(pitch * (5 - i) + 10.5, passes(i), 2)
         Next
         Assert.Equal(6, Array.FindAll(rough, Function(l) l = "G01Z-10.000").Length)
         Assert.Equal(6, Array.FindAll(rough, Function(l) l = "G01Z-20.000").Length)
