@@ -71,17 +71,12 @@ Public Class FormGraphKozai
     ''' once, until a drawing succeeds: dismissing the box repaints, and that fails the same way.
     ''' </summary>
     Private Sub KozaiPlot(ByVal reset As Integer)
-        Dim crcl = New Circle(0, 0, 10) '' 鋼材カーライン
         Try
             ''鋼材合わせ面用
             grp.Clear(Color.Black)
             If reset = 1 Then
                 MaxMinArea(Area1)
-                ' These locals shadow the fields, so the fields Pwidth and Pheight are not updated
-                ' here.
-                Dim Pwidth As Integer = PictureBox1.Width
-                Dim Pheight As Integer = PictureBox1.Height
-                setscale(Pwidth, Pheight, 0.9)
+                setscale(PictureBox1.Width, PictureBox1.Height, 0.9)
             End If
             ' The block is drawn first, right after the clear, so every overlay is painted on top
             ' of it.
@@ -119,14 +114,12 @@ Public Class FormGraphKozai
     End Sub
     Private Sub plotKozai()
         Dim Lines(4) As Line
-        Dim Li0 As Object = New Line, Li1 As Object = New Line
-        Dim LiD(4) As Line
+        Dim Li0 As New Line, Li1 As New Line
         Dim Pt3D(4) As Pnt3D
         myPen.Color = Color.Magenta
         myPen.Width = 2
         For i = 1 To 4
             Lines(i) = New Line
-            LiD(i) = New Line
             Pt3D(i) = New Pnt3D
         Next
         ' Corner order follows the outline drawn below (Li0, across to Li1.SP, Li1, back to
@@ -177,7 +170,7 @@ Public Class FormGraphKozai
     End Sub
     Private Sub ToolDown()
         Dim Lines(4) As Line
-        Dim prevLinef As Object = New Line
+        Dim prevLinef As New Line
 
         For i = 1 To 4
             Lines(i) = New Line
@@ -444,8 +437,8 @@ Public Class FormGraphKozai
             Dim xm As Integer = Pwidth / 2
             Dim ym As Integer = Pheight / 2
             ' Pwithの比率　ー＞　ymで求める
-            Dim xp As Double = CDbl(Math.Abs(Pos2.X - Pos1.X) / Pwidth)
-            Dim yp As Double = CDbl(Math.Abs(Pos2.Y - Pos1.Y) / Pheight)
+            Dim xp As Double = Math.Abs(Pos2.X - Pos1.X) / Pwidth
+            Dim yp As Double = Math.Abs(Pos2.Y - Pos1.Y) / Pheight
             Dim cl As Double
             ' The larger fraction is used so the whole rectangle fits. Example: a 250×140 drag on
             ' a 1000×700 picture gives 0.25 and 0.2, so the scale grows by 4.
