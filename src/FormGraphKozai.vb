@@ -81,11 +81,11 @@ Public Class FormGraphKozai
             ' The block is drawn first, right after the clear, so every overlay is painted on top
             ' of it.
             plotKozai()
-            Dim z As Double = 10
+            Dim pitch As Double = 10
             If icl = True Then
                 nxtPen.Color = Color.MediumBlue
                 nxtPen.Width = 1
-                carln(type, z, nxtPen)
+                carln(type, pitch, nxtPen)
             End If
             If ianz = True Then
                 Anzen()
@@ -170,17 +170,17 @@ Public Class FormGraphKozai
     End Sub
     Private Sub ToolDown()
         Dim Lines(4) As Line
-        Dim prevLinef As New Line
+        Dim chord As New Line
 
         For i = 1 To 4
             Lines(i) = New Line
         Next
         myPenD.color = Color.LightSeaGreen
         myPen.width = 1
-        Dim incpf As Integer
+        Dim InterSecFlg As Integer
         If incp = 1 Then
-            Box3.intsec(Line1, incpf, prevLinef)
-            GoLinLD(prevLinef)
+            Box3.Intsec(Line1, InterSecFlg, chord)
+            GoLinLD(chord)
         End If
         If incp = 1 Then
             Box3.Get4Line(Lines) ''
@@ -205,41 +205,41 @@ Public Class FormGraphKozai
         myPen.width = 1
         myPenD.color = Color.Yellow
         myPenD.width = 1
-        Dim aa2 As String
+        Dim ln As String
         Try
             Do
-                Dim istr2 As Integer
-                aa2 = Ssr.ReadLine
-                If aa2 Is Nothing Then Exit Do
-                istr2 = CInt(aa2)
-                If istr2 = -9999 Then Exit Do
-                aa2 = Ssr.ReadLine
-                If aa2 Is Nothing Then Exit Do
+                Dim code As Integer
+                ln = Ssr.ReadLine
+                If ln Is Nothing Then Exit Do
+                code = CInt(ln)
+                If code = -9999 Then Exit Do
+                ln = Ssr.ReadLine
+                If ln Is Nothing Then Exit Do
                 ' Fields must be separated by single spaces, since an empty field fails CDbl. More
                 ' than 10 fields overruns arr.
-                Dim ss As String() = aa2.Split(" ")
+                Dim fields As String() = ln.Split(" ")
                 Dim i As Integer = 0
                 ' arr is reused, so entries past this record's field count keep values from earlier
                 ' records.
-                For Each sss As String In ss
+                For Each field As String In fields
                     i += 1
-                    arr(i) = CDbl(sss)
+                    arr(i) = CDbl(field)
                 Next
-                If istr2 = 1011 Or istr2 = 1012 Then
+                If code = 1011 Or code = 1012 Then
                     movf2(3, arr, 4, xy, 1)
-                    If istr2 = 1011 Then
+                    If code = 1011 Then
                         GoLine(arr, xy)
                     Else
                         GoLineD(arr, xy)
                     End If
-                ElseIf istr2 = 1013 Then
+                ElseIf code = 1013 Then
                     pltArr(arr)
-                ElseIf istr2 = 1014 Then
+                ElseIf code = 1014 Then
                     dspCir(arr)         '' 円描画
-                ElseIf istr2 = -9988 Then
+                ElseIf code = -9988 Then
                     dspArc(arr)         '' 円弧描画
                 End If
-            Loop Until aa2 Is Nothing
+            Loop Until ln Is Nothing
         Finally
             Ssr.Close()
         End Try
@@ -437,15 +437,15 @@ Public Class FormGraphKozai
             Dim xm As Integer = Pwidth / 2
             Dim ym As Integer = Pheight / 2
             ' Pwithの比率　ー＞　ymで求める
-            Dim xp As Double = Math.Abs(Pos2.X - Pos1.X) / Pwidth
-            Dim yp As Double = Math.Abs(Pos2.Y - Pos1.Y) / Pheight
+            Dim xRatio As Double = Math.Abs(Pos2.X - Pos1.X) / Pwidth
+            Dim yRatio As Double = Math.Abs(Pos2.Y - Pos1.Y) / Pheight
             Dim cl As Double
             ' The larger fraction is used so the whole rectangle fits. Example: a 250×140 drag on
             ' a 1000×700 picture gives 0.25 and 0.2, so the scale grows by 4.
-            If xp > yp Then
-                cl = xp
+            If xRatio > yRatio Then
+                cl = xRatio
             Else
-                cl = yp
+                cl = yRatio
             End If
             '新しいスケールと原点
             Dim xpO As Double = (CInt((Pos1.X + Pos2.X) / 2) - DispModule.xp) / Scal
