@@ -5,7 +5,7 @@ Partial Public Class FormKozai
     Dim Sx, Sy, Ex, Ey As Double
     Dim AddX, tmpX, tmpY, tmpZ As Double
     Dim [type] As Integer
-    Dim p1, p2
+    Dim p1, p2 As Pnt
 
     Friend WithEvents txtMaxHaba As System.Windows.Forms.TextBox
     Friend WithEvents txtMiniHaba As System.Windows.Forms.TextBox
