@@ -10,10 +10,10 @@ Public Class FormMain
 
     Private Sub btnKozai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKozai.Click
 
-        Dim kozai As FormKozai = New FormKozai
+        Dim form As FormKozai = New FormKozai
 
         If UserRightCheck.UserCheckRight = True Then
-            kozai.ShowDialog()
+            form.ShowDialog()
         End If
 
     End Sub
