@@ -19,7 +19,6 @@ Public Class FormGraphKozai
     ''' Shared by the overlays; each one sets its own colour and width before drawing.
     ''' </summary>
     Dim nxtPen As New Pen(Color.Silver, 1)
-    Dim myBrush As New SolidBrush(Color.Red)
     Private Pwidth As Integer
     Private Pheight As Integer
     Private isDrag As Boolean = False
